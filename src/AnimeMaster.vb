@@ -38,8 +38,9 @@ Public Class AnimeMaster
             Me.Hide()
         Else
             ' Application.Exit rather than Me.Close, so the helper windows opened from here are
-            ' closed as well.
-            Application.Exit()
+            ' closed as well. Exit raises this event again, which Mono does not guard against, so a
+            ' close that Exit started does not call it once more.
+            If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
         End If
     End Sub
 
