@@ -86,9 +86,12 @@ Public Class MainWindowTests
         Run(Sub()
                 Dim main = OpenMain(Page("A"))
                 main.ToolStripButton7.PerformClick()
-                main.EditURLToolStripMenuItem.PerformClick()
-                Assert.Single(Application.OpenForms.OfType(Of Global.AnimeMaster.URL_Edit)())
                 Assert.True(App.MyProject.Forms.URL_Edit.Visible)
+                App.MyProject.Forms.URL_Edit.Close()
+                main.EditURLToolStripMenuItem.PerformClick()
+                Assert.True(App.MyProject.Forms.URL_Edit.Visible)
+                main.ToolStripButton7.PerformClick()
+                Assert.Single(Application.OpenForms.OfType(Of Global.AnimeMaster.URL_Edit)())
             End Sub)
     End Sub
 
@@ -171,6 +174,8 @@ Public Class MainWindowTests
                 App.Settings.Reload()
                 Assert.Contains(Page("A"), App.Settings.Bookmarks)
                 Assert.True(App.Settings.Use_tray)
+                Assert.False(App.Settings.Clear_clip)
+                Assert.Equal(New Point(0, 0), App.Settings.Sites_location)
             End Sub)
     End Sub
 End Class
