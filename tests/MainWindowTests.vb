@@ -148,6 +148,8 @@ Public Class MainWindowTests
                 App.Settings.On_tray = True
                 Dim main = OpenMain(Page("A"))
                 main.Close()
+                Raise(main.NotifyIcon1, "OnClick", EventArgs.Empty)
+                Assert.Equal("Right click to show options.", main.NotifyIcon1.BalloonTipText)
                 main.ShowAnimeMasterToolStripMenuItem.PerformClick()
                 Assert.True(main.Visible)
                 main.SettingsToolStripMenuItem.PerformClick()

@@ -100,8 +100,8 @@ Friend Module Ui
         Return main.WebBrowser1.Url IsNot Nothing AndAlso main.WebBrowser1.Url.ToString = url AndAlso Not main.ToolStripButton12.Available
     End Function
 
-    ''' <summary>Raises a control's event through its protected On... method, as a user's action does.</summary>
-    Sub Raise(target As Control, method As String, e As EventArgs)
+    ''' <summary>Raises a control's or component's event through its own On... method, as a user's action does.</summary>
+    Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
