@@ -23,13 +23,13 @@ Public Class AnimeMaster
     End Sub
 
     ''' <summary>
-    ''' Closing only hides the window while On_tray is set, so the process keeps running and the
-    ''' tray menu's Exit is the way out. The clipboard is cleared on every close attempt, including
-    ''' a hide to the tray.
+    ''' Closing by the user only hides the window while On_tray is set, so the process keeps running
+    ''' and the tray menu's Exit is the way out; Application.Exit, a shutdown or a log-off closes it.
+    ''' The clipboard is cleared on every close attempt, including a hide to the tray.
     ''' </summary>
     Private Sub AnimeMaster_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If My.Settings.Clear_clip Then My.Computer.Clipboard.Clear()
-        If My.Settings.On_tray Then
+        If My.Settings.On_tray And e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             NotifyIcon1.BalloonTipText = "I'll be down here! Click me if you need me again. :)"
             NotifyIcon1.BalloonTipTitle = "Down here!"
@@ -282,9 +282,7 @@ Public Class AnimeMaster
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         If MsgBox("All processes will be terminated. Continue?", MsgBoxStyle.YesNo, "Please confirm") = vbYes Then
-            ' This must be cleared before Application.Exit. Exit raises FormClosing on this form,
-            ' and with On_tray still set the handler would cancel the close and keep the process
-            ' alive.
+            ' Cleared for the rest of this run; the next start takes On_tray again from Use_tray.
             My.Settings.On_tray = False
             Application.Exit()
         End If

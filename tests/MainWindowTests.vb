@@ -134,6 +134,11 @@ Public Class MainWindowTests
                 main.Close()
                 Assert.False(main.Visible Or main.IsDisposed)
                 Assert.False(System.Windows.Forms.Clipboard.ContainsText())
+                Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+                Raise(main, "OnFormClosing", shutdown)
+                Assert.False(shutdown.Cancel)
+                Assert.True(main.IsDisposed)
+                main = OpenMain(Page("A"))
                 App.MyProject.Forms.Bookmarks.Show()
                 App.Settings.On_tray = False
                 main.Close()
