@@ -83,7 +83,7 @@ Partial Class AnimeMaster
         'Browser
         '
         Me.Browser.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BookmarkThisToolStripMenuItem, Me.URLManagementToolStripMenuItem})
-        Me.Browser.Name = "Tray"
+        Me.Browser.Name = "Browser"
         Me.Browser.Size = New System.Drawing.Size(170, 48)
         '
         'BookmarkThisToolStripMenuItem
@@ -122,7 +122,7 @@ Partial Class AnimeMaster
         'Tray
         '
         Me.Tray.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowAnimeMasterToolStripMenuItem, Me.LeaveToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ExitToolStripMenuItem})
-        Me.Tray.Name = "Browser"
+        Me.Tray.Name = "Tray"
         Me.Tray.Size = New System.Drawing.Size(178, 92)
         '
         'ShowAnimeMasterToolStripMenuItem
