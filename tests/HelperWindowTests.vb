@@ -1,4 +1,4 @@
-''' <summary>The helper windows' jobs, each opened through the main window's own button.</summary>
+''' <summary>What the helper windows do, each opened through the main window's own button.</summary>
 Public Class HelperWindowTests
     Private Shared Sub ClickLink(box As RichTextBox, url As String)
         Raise(box, "OnLinkClicked", New LinkClickedEventArgs(url))

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>The main window's jobs, through its own buttons, menus and keys.</summary>
+''' <summary>What the main window does, through its own buttons, menus and keys.</summary>
 Public Class MainWindowTests
     <Fact>
     Sub StartOpensTheMainWindowOnTheStartPageAndTakesOnTrayFromUseTray()
